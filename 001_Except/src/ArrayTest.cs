@@ -1,0 +1,94 @@
+/*
+ * Fills a float array and a list with 0 through 9, then walks the list one index past its end,
+ * printing each index with value divided by index. Whichever exception stops the loop is recorded
+ * with ProjectData, its message and stack trace are printed, and then it is cleared.
+ */
+using Microsoft.VisualBasic.Helpers;
+using System.Diagnostics;
+using System.Collections;
+using Microsoft.VisualBasic;
+using System;
+
+namespace Except
+{
+	public class ArrayTest
+	{
+		
+		public ArrayTest()
+		{
+		}
+		
+		[STAThread]
+		public static void Main()
+		{
+			ArrayList lis;
+			int i;
+			int intCounter = 10;
+			float[] A = new float[11];
+			{
+				i = 0;
+				do
+				{
+					A[i] = i;
+					i = checked(i + 1);
+				}
+				while (i <= 9);
+			}
+			lis = new ArrayList();
+			{
+				i = 0;
+				do
+				{
+					lis.Add(i);
+					i = checked(i + 1);
+				}
+				while (i <= 9);
+			}
+			int r;
+			
+			try
+			{
+				int upper = lis.Count;
+				int init = 0;
+				i = init;
+				// With stop equal to Count (10) and a <= test, i reaches 10, one past the last
+				// index 9.
+				int stop = upper;
+				
+				for (i = init; i <= stop; i = checked(i + 1))
+				{
+					// At i = 10 the ArrayList indexer throws ArgumentOutOfRangeException, which
+					// only the general Exception handler matches.
+					r = IntegerType.FromObject(lis[i]);
+					// Both operands are doubles, so i = 0 gives 0/0 = NaN with no
+					// DivideByZeroException, and i = 1 to 9 give 1.
+					Console.WriteLine(i.ToString() + " " + StringType.FromDouble((double) r / (double) i));
+				}
+			}
+			catch (DivideByZeroException dE)
+			{
+				ProjectData.SetProjectError(dE);
+				DivideByZeroException err = dE;
+				Console.WriteLine(err.Message);
+				Console.WriteLine(err.StackTrace);
+				ProjectData.ClearProjectError();
+			}
+			catch (IndexOutOfRangeException IOORE)
+			{
+				ProjectData.SetProjectError(IOORE);
+				IndexOutOfRangeException instance = IOORE;
+				Console.WriteLine(instance.Message);
+				Console.WriteLine(instance.StackTrace);
+				ProjectData.ClearProjectError();
+			}
+			catch (Exception x)
+			{
+				ProjectData.SetProjectError(x);
+				Exception e = x;
+				Console.WriteLine("general exception" + e.Message);
+				Console.WriteLine(e.StackTrace);
+				ProjectData.ClearProjectError();
+			}
+		}
+	}
+}

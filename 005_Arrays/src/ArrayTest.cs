@@ -1,0 +1,70 @@
+/*
+ * Main fills an eleven-slot float array and a ten-item ArrayList, then reads the list three times:
+ * within bounds, and twice with Count as an inclusive bound, caught and then uncaught.
+ */
+using System;
+using System.Collections;
+namespace Arrays
+{
+	public class ArrayTest
+	{
+		// Main subroutine
+		[STAThread()]
+		public static void  Main()
+		{
+			ArrayList numbers;
+			int n;
+			
+			int a = 10;
+			// Eleven slots, so the inclusive bound n <= 10 stays in range.
+			float[] d = new float[11];
+			
+			for (n = 0; n <= 10; n++)
+			{
+				d[n] = n;
+				Console.WriteLine(n + " " + d[n]);
+			}
+			
+			numbers = new System.Collections.ArrayList();
+			for (n = 0; n <= (9); n++)
+			{
+				numbers.Add(n);
+			}
+			int vNumberOfElementsInMyArray = 0;
+			int endOfvNumbers = numbers.Count - 1;
+			System.Exception oException;
+			for (n = vNumberOfElementsInMyArray; n <= endOfvNumbers; n++)
+			{
+				Console.WriteLine(numbers[n] );
+				Console.WriteLine(numbers[n] );
+			}
+			
+			try
+			{
+				int vNumberOfElementsInMyArray2 = 0;
+				// Count rather than Count - 1 makes the last pass ask for index 10, which throws
+				// after 0 to 9 are written.
+				int endOfvNumbers2 = numbers.Count;
+				for (n = vNumberOfElementsInMyArray2; n <= endOfvNumbers2; n++)
+					Console.Write( numbers[n]);
+			}
+			catch (System.Exception oEx)
+			{
+				Microsoft.VisualBasic.Helpers.ProjectData.SetProjectError(oEx);
+				oException = oEx;
+				Console.WriteLine(oException.Message);
+				Console.WriteLine(oException.StackTrace);
+				Microsoft.VisualBasic.Helpers.ProjectData.ClearProjectError();
+			}
+			Console.WriteLine("end of loop");
+			
+			int vNumberOfElementsInMyArray3 = 0;
+			int endOfvNumbers3 = numbers.Count;
+			// There is no handler here, so index 10 ends the program and the final message is
+			// never printed.
+			for (n = vNumberOfElementsInMyArray3; n <= endOfvNumbers3; n++)
+				Console.WriteLine(numbers[n]);
+			Console.WriteLine("end of loop");
+		}
+	}
+}
