@@ -10,5 +10,19 @@ Partial Public Class _Deleted
 
     Private components As Container
 
+    Private Sub InitializeComponent()
+        components = New Container
+        mnMain = New MainMenu(components)
+        mnFile = New MenuItem("File")
+        mnOpen = New CmdMenu("Open", AddressOf openFile, evh)
+        mnQuit = New CmdMenu("Quit", AddressOf quit, evh)
+        rdButn = New comdButton("Red", AddressOf red, evh)
+        mnFile.MenuItems.AddRange(New MenuItem() {mnOpen, mnQuit})
+        mnMain.MenuItems.Add(mnFile)
+        Menu = mnMain
+        rdButn.Location = New Point(100, 100)
+        Controls.Add(rdButn)
+    End Sub
+
 #End Region
 End Class

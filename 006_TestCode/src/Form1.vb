@@ -7,6 +7,7 @@ Public Class Form1
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
+        init()
 
     End Sub
 
@@ -25,9 +26,11 @@ Public Class Form1
         Cursor.Current = Cursors.WaitCursor
 
         fileNumber = FreeFile()
+        FileOpen(fileNumber, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "init.txt"), OpenMode.Input)
         ' Input reads one value for this file number into myEvenstr; the next assignment
         ' replaces it.
         Input(fileNumber, myEvenstr)
+        FileClose(fileNumber)
 
         Dim list1 As ArrayList
         list1 = New ArrayList()

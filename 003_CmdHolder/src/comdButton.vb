@@ -1,0 +1,21 @@
+''' <summary>
+''' Button that holds the command its click runs.
+''' </summary>
+Public Class comdButton
+    Inherits Button
+    Implements CmdHolder
+
+    Private command As Action
+
+    Public Sub New(ByVal caption As String, ByVal command As Action, ByVal evh As EventHandler)
+        MyBase.New()
+        Text = caption
+        AddHandler Click, evh
+        Me.command = command
+    End Sub
+
+    Public Sub Execute() Implements CmdHolder.Execute
+        command()
+    End Sub
+
+End Class
