@@ -83,7 +83,7 @@ namespace ConsoleTests
 				Assert.Equal(n + " " + n, lines[n]);
 			for (int n = 0; n <= 19; n++)
 				Assert.Equal((n / 2).ToString(), lines[11 + n]);
-			Assert.Equal("0123456789" + ((Exception)thrown).Message, lines[31] + Environment.NewLine + lines[32]);
+			Assert.Equal("0123456789" + thrown.Message, lines[31] + Environment.NewLine + lines[32]);
 			Assert.Contains("Arrays.ArrayTest.Main", lines[34]);
 			Assert.Equal("end of loop", lines[35]);
 			for (int n = 0; n <= 9; n++)
