@@ -1,6 +1,6 @@
 /*
  * Main fills an eleven-slot float array and a ten-item ArrayList, then reads the list three times:
- * within bounds, and twice with Count as an inclusive bound, caught and then uncaught.
+ * within bounds, with Count as an inclusive bound and the exception caught, and within bounds again.
  */
 using System;
 using System.Collections;
@@ -59,9 +59,8 @@ namespace Arrays
 			Console.WriteLine("end of loop");
 			
 			int vNumberOfElementsInMyArray3 = 0;
-			int endOfvNumbers3 = numbers.Count;
-			// There is no handler here, so index 10 ends the program and the final message is
-			// never printed.
+			int endOfvNumbers3 = numbers.Count - 1;
+			// There is no handler here, so the bound is Count - 1 and the final message is printed.
 			for (n = vNumberOfElementsInMyArray3; n <= endOfvNumbers3; n++)
 				Console.WriteLine(numbers[n]);
 			Console.WriteLine("end of loop");

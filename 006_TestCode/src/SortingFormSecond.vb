@@ -15,9 +15,11 @@ Public Class SortingFormSecond
         Cursor.Current = Cursors.WaitCursor
 
         fileNumber = FreeFile()
+        FileOpen(fileNumber, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "init.txt"), OpenMode.Input)
         ' Input reads one value for this file number into myEvenstr; the assignment below
         ' replaces it.
         Input(fileNumber, myEvenstr)
+        FileClose(fileNumber)
 
         Dim list1 As ArrayList
         list1 = New ArrayList()

@@ -74,21 +74,21 @@ namespace ConsoleTests
 		}
 
 		[Fact]
-		public void ArraysCatchesTheFirstReadPastTheEndAndNotTheSecond()
+		public void ArraysCatchesTheReadPastTheEndThenReadsWithinBounds()
 		{
 			Exception thrown;
 			string[] lines = Run("Arrays", out thrown);
-			Assert.IsType<ArgumentOutOfRangeException>(thrown);
+			Assert.Null(thrown);
 			for (int n = 0; n <= 10; n++)
 				Assert.Equal(n + " " + n, lines[n]);
 			for (int n = 0; n <= 19; n++)
 				Assert.Equal((n / 2).ToString(), lines[11 + n]);
-			Assert.Equal("0123456789" + thrown.Message, lines[31] + Environment.NewLine + lines[32]);
+			Assert.StartsWith("0123456789Index was out of range.", lines[31]);
 			Assert.Contains("Arrays.ArrayTest.Main", lines[34]);
 			Assert.Equal("end of loop", lines[35]);
 			for (int n = 0; n <= 9; n++)
 				Assert.Equal(n.ToString(), lines[36 + n]);
-			Assert.Equal("", lines[46]);
+			Assert.Equal("end of loop", lines[46]);
 		}
 	}
 
