@@ -3,7 +3,7 @@
  * printing each index with value divided by index. Whichever exception stops the loop is recorded
  * with ProjectData, its message and stack trace are printed, and then it is cleared.
  */
-using Microsoft.VisualBasic.Helpers;
+using Microsoft.VisualBasic.CompilerServices;
 using System.Diagnostics;
 using System.Collections;
 using Microsoft.VisualBasic;

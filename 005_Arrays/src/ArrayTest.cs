@@ -50,11 +50,11 @@ namespace Arrays
 			}
 			catch (System.Exception oEx)
 			{
-				Microsoft.VisualBasic.Helpers.ProjectData.SetProjectError(oEx);
+				Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(oEx);
 				oException = oEx;
 				Console.WriteLine(oException.Message);
 				Console.WriteLine(oException.StackTrace);
-				Microsoft.VisualBasic.Helpers.ProjectData.ClearProjectError();
+				Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError();
 			}
 			Console.WriteLine("end of loop");
 			
