@@ -48,14 +48,9 @@ namespace Except
 			
 			try
 			{
-				int upper = lis.Count;
-				int init = 0;
-				i = init;
-				// With stop equal to Count (10) and a <= test, i reaches 10, one past the last
+				// With Count (10) as the bound and a <= test, i reaches 10, one past the last
 				// index 9.
-				int stop = upper;
-				
-				for (i = init; i <= stop; i = checked(i + 1))
+				for (i = 0; i <= lis.Count; i = checked(i + 1))
 				{
 					// At i = 10 the ArrayList indexer throws ArgumentOutOfRangeException, which
 					// only the general Exception handler matches.
@@ -68,25 +63,22 @@ namespace Except
 			catch (DivideByZeroException dE)
 			{
 				ProjectData.SetProjectError(dE);
-				DivideByZeroException err = dE;
-				Console.WriteLine(err.Message);
-				Console.WriteLine(err.StackTrace);
+				Console.WriteLine(dE.Message);
+				Console.WriteLine(dE.StackTrace);
 				ProjectData.ClearProjectError();
 			}
 			catch (IndexOutOfRangeException IOORE)
 			{
 				ProjectData.SetProjectError(IOORE);
-				IndexOutOfRangeException instance = IOORE;
-				Console.WriteLine(instance.Message);
-				Console.WriteLine(instance.StackTrace);
+				Console.WriteLine(IOORE.Message);
+				Console.WriteLine(IOORE.StackTrace);
 				ProjectData.ClearProjectError();
 			}
 			catch (Exception x)
 			{
 				ProjectData.SetProjectError(x);
-				Exception e = x;
-				Console.WriteLine("general exception" + e.Message);
-				Console.WriteLine(e.StackTrace);
+				Console.WriteLine("general exception" + x.Message);
+				Console.WriteLine(x.StackTrace);
 				ProjectData.ClearProjectError();
 			}
 		}

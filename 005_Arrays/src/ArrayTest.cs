@@ -30,10 +30,7 @@ namespace Arrays
 			{
 				numbers.Add(n);
 			}
-			int vNumberOfElementsInMyArray = 0;
-			int endOfvNumbers = numbers.Count - 1;
-			System.Exception oException;
-			for (n = vNumberOfElementsInMyArray; n <= endOfvNumbers; n++)
+			for (n = 0; n <= numbers.Count - 1; n++)
 			{
 				Console.WriteLine(numbers[n] );
 				Console.WriteLine(numbers[n] );
@@ -41,27 +38,22 @@ namespace Arrays
 			
 			try
 			{
-				int vNumberOfElementsInMyArray2 = 0;
 				// Count rather than Count - 1 makes the last pass ask for index 10, which throws
 				// after 0 to 9 are written.
-				int endOfvNumbers2 = numbers.Count;
-				for (n = vNumberOfElementsInMyArray2; n <= endOfvNumbers2; n++)
+				for (n = 0; n <= numbers.Count; n++)
 					Console.Write( numbers[n]);
 			}
 			catch (System.Exception oEx)
 			{
 				Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(oEx);
-				oException = oEx;
-				Console.WriteLine(oException.Message);
-				Console.WriteLine(oException.StackTrace);
+				Console.WriteLine(oEx.Message);
+				Console.WriteLine(oEx.StackTrace);
 				Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError();
 			}
 			Console.WriteLine("end of loop");
 			
-			int vNumberOfElementsInMyArray3 = 0;
-			int endOfvNumbers3 = numbers.Count - 1;
 			// There is no handler here, so the bound is Count - 1 and the final message is printed.
-			for (n = vNumberOfElementsInMyArray3; n <= endOfvNumbers3; n++)
+			for (n = 0; n <= numbers.Count - 1; n++)
 				Console.WriteLine(numbers[n]);
 			Console.WriteLine("end of loop");
 		}
