@@ -6,7 +6,7 @@ Public Class CmdHolderTests
 
     <Fact>
     Public Sub RedButtonTurnsTheFormRed()
-        Using form As New CmdHolder._Deleted
+        Using form As New CmdHolder.CmdForm
             form.Show()
             Dim red As Button = CType(form.Controls(0), Button)
             Assert.Equal("Red", red.Text)
@@ -17,7 +17,7 @@ Public Class CmdHolderTests
 
     <Fact>
     Public Sub FileOpenShowsTheOpenFileDialog()
-        Using form As New CmdHolder._Deleted
+        Using form As New CmdHolder.CmdForm
             form.Show()
             Dim shown As String = Nothing
             Dim closer As New Timer
@@ -44,7 +44,7 @@ Public Class CmdHolderTests
 
     <Fact>
     Public Sub FileQuitClosesTheForm()
-        Dim form As New CmdHolder._Deleted
+        Dim form As New CmdHolder.CmdForm
         form.Show()
         Dim quit As MenuItem = form.Menu.MenuItems(0).MenuItems(1)
         Assert.Equal("Quit", quit.Text)

@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Partial Public Class _Deleted
+Partial Public Class CmdForm
 #Region "Window Form Designer generated code"
     Private mnMain As MainMenu
     Private mnFile As MenuItem
