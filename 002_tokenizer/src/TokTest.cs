@@ -59,10 +59,10 @@ namespace tokenizer
 
         public string nextToken()
         {
-            int i3 = this.i;
+            int index = this.i;
             this.i = checked(this.i + 1);
             // Past the last word, every call returns "".
-            return (i3 < sArray.Length ? sArray[i3] : "");
+            return (index < sArray.Length ? sArray[index] : "");
         }
 
         private string s;
